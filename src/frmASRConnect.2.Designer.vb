@@ -1,0 +1,77 @@
+Partial Class frmASRConnect
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form 設計工具產生的程式碼 "
+	Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
+	Public WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuConnection As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuUnConnection As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuSet As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents Conn_Command As System.Windows.Forms.Button
+	Public WithEvents UnConnect_Command As System.Windows.Forms.Button
+	Public WithEvents Exit_Command As System.Windows.Forms.Button
+	Public WithEvents Setting_Command As System.Windows.Forms.Button
+	Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+	Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+	Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+	Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+	Friend WithEvents ASRTabPage6 As System.Windows.Forms.TabPage
+	Friend WithEvents ASRTabPage5 As System.Windows.Forms.TabPage
+	Friend WithEvents ASRTabPage4 As System.Windows.Forms.TabPage
+	Friend WithEvents ASRTabPage3 As System.Windows.Forms.TabPage
+	Friend WithEvents ASRTabPage2 As System.Windows.Forms.TabPage
+	Friend WithEvents ASRTabPage1 As System.Windows.Forms.TabPage
+	Friend WithEvents ASRTabControl As System.Windows.Forms.TabControl
+	Public WithEvents OwnFrame_1 As System.Windows.Forms.GroupBox
+	Public WithEvents OwnPortNo_1 As System.Windows.Forms.TextBox
+	Public WithEvents OwnLabel_14 As System.Windows.Forms.Label
+	Public WithEvents OwnLabel_11 As System.Windows.Forms.Label
+	Public WithEvents OwnLabel_13 As System.Windows.Forms.Label
+	Public WithEvents OwnLabel_12 As System.Windows.Forms.Label
+	Friend WithEvents OwnCheckBox_11 As System.Windows.Forms.CheckBox
+	Friend WithEvents OwnCheckBox_12 As System.Windows.Forms.CheckBox
+	Friend WithEvents OwnPanel_12 As System.Windows.Forms.Panel
+	Friend WithEvents OwnPanel_11 As System.Windows.Forms.Panel
+	Friend WithEvents OwnPro_Button_12 As System.Windows.Forms.RadioButton
+	Friend WithEvents OwnPro_Button_11 As System.Windows.Forms.RadioButton
+	Friend WithEvents OwnType_Button_12 As System.Windows.Forms.RadioButton
+	Friend WithEvents OwnType_Button_11 As System.Windows.Forms.RadioButton
+	Public WithEvents OtherFrame_1 As System.Windows.Forms.GroupBox
+	Friend WithEvents Other_Button_12 As System.Windows.Forms.RadioButton
+	Friend WithEvents Other_Button_11 As System.Windows.Forms.RadioButton
+	Friend WithEvents OtherPanel_1 As System.Windows.Forms.Panel
+	Public WithEvents OtherLabel_13 As System.Windows.Forms.Label
+	Public WithEvents OtherLabel_12 As System.Windows.Forms.Label
+	Public WithEvents OtherPortNo_1 As System.Windows.Forms.TextBox
+	Public WithEvents OtherLabel_11 As System.Windows.Forms.Label
+	Public WithEvents IPSet_Text_11 As System.Windows.Forms.TextBox
+	Public WithEvents IPSet_Text_12 As System.Windows.Forms.TextBox
+	Public WithEvents IPSet_Text_13 As System.Windows.Forms.TextBox
+	Public WithEvents IPSet_Text_14 As System.Windows.Forms.TextBox
+	Public WithEvents Adr_Label_11 As System.Windows.Forms.Label
+	Public WithEvents Adr_Label_12 As System.Windows.Forms.Label
+	Public WithEvents Adr_Label_13 As System.Windows.Forms.Label
+	Public WithEvents SendFrame_1 As System.Windows.Forms.GroupBox
+	Friend WithEvents SendType_Button_12 As System.Windows.Forms.RadioButton
+	Friend WithEvents SendType_Button_11 As System.Windows.Forms.RadioButton
+	Friend WithEvents SendPanel_1 As System.Windows.Forms.Panel
+	Public WithEvents SendLabel_12 As System.Windows.Forms.Label
+	Public WithEvents SendCyclic_1 As System.Windows.Forms.TextBox
+	Public WithEvents SendLabel_11 As System.Windows.Forms.Label
+	Friend WithEvents SendCyclic_Button_12 As System.Windows.Forms.RadioButton
+	Friend WithEvents SendCyclic_Button_11 As System.Windows.Forms.RadioButton
+	Friend WithEvents SendCyclic_Button_13 As System.Windows.Forms.RadioButton
+	Friend WithEvents SendCyclic_Button_14 As System.Windows.Forms.RadioButton
+	Public WithEvents OwnFrame_2 As System.Windows.Forms.GroupBox
+	Friend WithEvents OwnPanel_21 As System.Windows.Forms.Panel
+	Friend WithEvents OwnPro_Button_22 As System.Windows.Forms.RadioButton
+	Friend WithEvents OwnPro_Button_21 As System.Windows.Forms.RadioButton
+	Friend WithEvents OwnPanel_22 As System.Windows.Forms.Panel
+	Friend WithEvents OwnType_Button_22 As System.Windows.Forms.RadioButton
+	Friend WithEvents OwnType_Button_21 As System.Windows.Forms.RadioButton
+	Friend WithEvents OwnCheckBox_22 As System.Windows.Forms.CheckBox
+#End Region 
+
+End Class
