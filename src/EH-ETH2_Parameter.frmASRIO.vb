@@ -7,7 +7,7 @@ Partial Public Class frmASRIO
     ''' come from the device when frmASR.Conn_Command is disabled, otherwise from a setup file that
     ''' was read.
     ''' </summary>
-    Private Sub frmASRIO_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmASRIO_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         ' A Byte is enough here because the connection loop only counts 1 to 6.
         Dim j As Byte

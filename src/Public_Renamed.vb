@@ -89,6 +89,14 @@ Module Public_Renamed
     Public Const BUFFSET As Byte = 7
     Public Const LOGREAD As Byte = 8
 
+    Public Enum Display_Number As Byte
+        DSP_A_Monitor = 3
+    End Enum
+
+    Public Enum Ini_Number As Byte
+        ASR_INI = 2
+    End Enum
+
     ''' <summary>
     ''' These codes match IOCK_Sub, IORD_Sub and the cases in Convert_RangeCK. IO_WR (&amp;HA) is
     ''' also used there as the digit limit 10.
@@ -1429,7 +1437,7 @@ ErrEND:
         Sal(0) = &H2
         Sal(1) = &H2
         Sal(2) = &H45
-        Sal(3) = &HB7
+        Sal(3) = &HB9
 
         P_Cnt = Communication_232C(Sal, RData)
 
@@ -1855,7 +1863,7 @@ ErrEND:
             Exit Function
         End If
         R_Cnt2 = 0
-        For R_Cnt = 2 To P_Cnt - 2
+        For R_Cnt = 2 To P_Cnt - 1
             R_Data(R_Cnt2) = RData(R_Cnt)
             R_Cnt2 = R_Cnt2 + 1
         Next R_Cnt
@@ -2337,7 +2345,7 @@ ErrEND:
     ''' given, otherwise a field name for field-specific errors, otherwise PSTEXT. CoNo1 and CoNo2
     ''' are inserted as connection numbers; an empty one is shown as the letter m, n or p.
     ''' </summary>
-    Public Sub Error_Disp(ByVal Err_Code As Byte, ByVal Parm_Error As Integer, ByVal Err_Title As String, ByVal CoNo1 As String, ByVal CoNo2 As String)
+    Public Sub Error_Disp(ByVal Err_Code As Byte, ByVal Parm_Error As Integer, ByVal Err_Title As String, Optional ByVal CoNo1 As String = "", Optional ByVal CoNo2 As String = "")
         Dim CoNo(2) As String
         Dim Err_Msg As String
         Dim Err_Addinf As String

@@ -45,7 +45,7 @@ Partial Public Class frmASRConnect
     Public WithEvents Check_Command As System.Windows.Forms.Button
 #End Region
 
-	Private Sub frmASRConnect_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub frmASRConnect_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim iKey_No As Byte
         ' The array holds 256 bytes, indices 0 to 255, and is reused for every reply.
         Dim Wrk_Data(255) As Byte
@@ -150,7 +150,7 @@ Partial Public Class frmASRConnect
 
     End Sub
 	
-	Private Sub frmASRConnect_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)
+	Private Sub frmASRConnect_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim ret As Short
         Dim Rec As Byte
         Dim uMsg As String

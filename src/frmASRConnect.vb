@@ -10,8 +10,8 @@ Partial Public Class frmASRConnect
 	
 	''' <summary>
 	''' Dim at class level declares a Private field, so only this class can read or set it. As a
-	''' Boolean field it starts as False when the form is constructed. It lies outside the designer
+	''' Boolean field it starts as True when the form is constructed, until the first Load. It lies outside the designer
 	''' region, so the designer does not rewrite it when the form is edited.
 	''' </summary>
-	Dim IsInitializing As Boolean
+	Dim IsInitializing As Boolean = True
 End Class

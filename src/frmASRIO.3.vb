@@ -13,7 +13,7 @@ Partial Public Class frmASRIO
     ''   機体：なし
     ''   備考：なし
     ''------------------------------------------------------------------------------------
-    Private Sub frmASRIO_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmASRIO_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Closing is never questioned while the connect button is enabled. Otherwise edits are
         ' checked, and answering No to the prompt sets e.Cancel so the form stays open.

@@ -15,10 +15,9 @@ Partial Public Class frmASRIO
 	Friend WithEvents mnuOperationManual As System.Windows.Forms.ToolStripMenuItem
 
 	''' <summary>
-	''' Class-level Dim is Private and starts as False. Nothing in this part of the class sets it,
-	''' so it only guards events if some other code raises it before controls are filled.
+	''' Class-level Dim is Private and starts as True, so the first Load builds the rows.
 	''' </summary>
-	Dim IsInitializing As Boolean
+	Dim IsInitializing As Boolean = True
 	''' <summary>
 	''' These arrays are declared without bounds, so each one is Nothing until ReDim or New gives it
 	''' a size. Indexing or looping over one before that throws NullReferenceException. Being

@@ -246,7 +246,7 @@ err:
     '*  Update          : 1999/06/28 Ethernet対応
     '*                  :            (外定義時)WK_SDPTL→Ser_Ins
     '*                  : 2001/02/21 変数，関数宣言解除によるMy管理文字列の削除
-    Private Sub SendMake_Data(ByRef S_Data() As Byte)
+    Friend Sub SendMake_Data(ByRef S_Data() As Byte)
 
         Dim SPTR As Short
         Dim WK_LGNO As Integer
