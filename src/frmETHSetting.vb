@@ -33,7 +33,7 @@ Friend Class frmETHSetting
             TimeOutCombo.Items.Add("Enable")
 
             MacSet_Text.ReadOnly = True
-            MacSet_Text.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            MacSet_Text.BackColor = System.Drawing.SystemColors.Control
 
             ' Item 0 is TCP/IP and item 1 is UDP/IP. The send and display code compare this text.
             For i = 0 To 3
@@ -324,7 +324,7 @@ Err_Renamed:
         End If
     End Sub
 
-    Private Sub TOutSet_Text_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TOutSet_Text_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TOutSet_Text.Enter
         TOutSet_Text.SelectionStart = 0
         TOutSet_Text.SelectionLength = TOutSet_Text.TextLength
     End Sub
@@ -335,7 +335,7 @@ Err_Renamed:
         PortSet_Text(Index).SelectionLength = PortSet_Text(Index).TextLength
 
     End Sub
-    Private Sub PortNo_Text_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PortNo_Text_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PortNo_Text.Enter
         PortNo_Text.SelectionStart = 0
         PortNo_Text.SelectionLength = PortNo_Text.TextLength
     End Sub
