@@ -20,14 +20,19 @@ Public Class PDF_DClass
 
         ' Speech_F 0 picks the Japanese manual and its error text. Any other value picks English.
         If Speech_F = 0 Then
-            strFileName = My.Application.Info.DirectoryPath & "\EH_ETH2_J.pdf"
+            strFileName = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "EH_ETH2_J.pdf")
         Else
-            strFileName = My.Application.Info.DirectoryPath & "\EH_ETH2_E.pdf"
+            strFileName = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "EH_ETH2_E.pdf")
         End If
 
         Try '起動に成功した時
             With objProcessStartInfo                    'ProcessStartInfoオブジェクトを作成する
                 .FileName = strFileName                 'ファイル(url)を開く
+                ' Mono cannot shell-open a document on Unix, so the desktop's opener opens it there.
+                If Environment.OSVersion.Platform = PlatformID.Unix Then
+                    .FileName = "xdg-open"
+                    .Arguments = """" & strFileName & """"
+                End If
                 .CreateNoWindow = False                 '新しいウィンドウを作成しない
                 .WindowStyle = ProcessWindowStyle.Normal    '通常ウィンドウで開く
             End With
