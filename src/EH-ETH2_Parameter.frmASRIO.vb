@@ -1027,7 +1027,9 @@ Partial Public Class frmASRIO
         RecSize_5.Multiline = False
         RecSize_6.Multiline = False
 
-        ' Disply read after change CPU condition?
+        ' Disply read after change CPU condition? Mono disables every other form during
+        ' ShowDialog, so frmASR is enabled again before its Connect button is read.
+        frmASR.Enabled = True
         If frmASR.Conn_Command.Enabled = False Then
             'Gerenal Parameter read and dispaly
             Enabled_Change(False)

@@ -75,7 +75,9 @@ Partial Public Class frmASRConnect
         End If
 
         ' A disabled Connect button on frmASR is taken to mean the module is connected, so the six
-        ' connections are read again.
+        ' connections are read again. Mono disables every other form (hidden frmASR too) during
+        ' ShowDialog, which would make its Connect button read as disabled here.
+        frmASR.Enabled = True
         If frmASR.Conn_Command.Enabled = False Then
             Enabled_Change(False)
             Key_Change(1)    '接続ボタンの設定無し

@@ -10,12 +10,13 @@ Public Class SetupTests
 
     Private Shared ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ehsetup")).FullName
 
-    ' Downloads the module's settings to a new file and changes its own IP address to .9.
+    ' Downloads the module's settings to a new file and changes its own IP address to .9 and
+    ' connection 2's own port to 2000.
     Private Shared Function DownloadAndEdit(ByVal F As frmSetup, ByVal Name As String) As String
         File.Delete(Name)
         Ui.FileName = Name
         F.DownLoad_Command.PerformClick()
-        File.WriteAllText(Name, File.ReadAllText(Name).Replace("[User IP address]" & vbCrLf & "HC0A80001", "[User IP address]" & vbCrLf & "HC0A80009"))
+        File.WriteAllText(Name, File.ReadAllText(Name).Replace("[User IP address]" & vbCrLf & "HC0A80001", "[User IP address]" & vbCrLf & "HC0A80009").Replace(vbCrLf & "2,H0401,", vbCrLf & "2,H07D0,"))
         Return Name
     End Function
 
@@ -45,9 +46,10 @@ Public Class SetupTests
                    Assert.Equal("9", E.IPSet_Text(3).Text)
                    E.IPSet_Text(3).Text = "10"
                    E.Close()
-                   Dim C = Ui.Open(MyProject.Forms.frmASRConnect)
-                   Assert.Equal("1025", C.OwnPortNo_2.Text)
-                   C.Close()
+                   Dim OwnPort2 As String = ""
+                   Ui.OnDialog = Sub(D) OwnPort2 = CType(D, frmASRConnect).OwnPortNo_2.Text
+                   Ui.Open(MyProject.Forms.frmASR).ASR_CON_Command.PerformClick()
+                   Assert.Equal("2000", OwnPort2)
                    Ui.FileName = Saved
                    F.FileSave_Command.PerformClick()
                    Assert.Equal(New String() {"Download complete !!", "File Open complete !!", "File Save complete !!"}, Ui.Shown.ToArray())

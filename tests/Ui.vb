@@ -12,12 +12,14 @@ Friend Class Ui
     Public Shared Answer As DialogResult = DialogResult.OK
     Public Shared Server As EHModule.ModuleServer
     Public Shared FileName As String = ""
+    Public Shared OnDialog As Action(Of Form)
 
     Public Shared Sub Run(ByVal Body As Action, Optional ByVal WithModule As Boolean = True)
         Dim Failure As Exception = Nothing
         Shown.Clear()
         Answer = DialogResult.OK
         FileName = ""
+        OnDialog = Nothing
         If WithModule Then
             Server = New EHModule.ModuleServer(0)
             Server.Start()
@@ -47,14 +49,17 @@ Friend Class Ui
                 End Try
             End Sub)
         T.SetApartmentState(Threading.ApartmentState.STA)
+        T.IsBackground = True
         T.Start()
-        T.Join()
+        ' A job stuck in a dialog fails its test instead of holding up the run.
+        If Not T.Join(TimeSpan.FromSeconds(90)) Then Failure = New TimeoutException("The job did not end within 90 s.")
         If WithModule Then Server.Stop()
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
     ' Mono shows MsgBox as a form of its own (its text is in the field msgbox_text), and a file
     ' dialog as a form whose owner is the FileDialog: it gets FileName typed in and its OK pressed.
+    ' Another dialog is handed to OnDialog and closed.
     Private Shared Sub AnswerMessageBox(ByVal sender As Object, ByVal e As EventArgs)
         Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -65,6 +70,9 @@ Friend Class Ui
                 Dim Owner As Object = F.GetType().GetField("owner", Hidden).GetValue(F)
                 CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(Owner), ComboBox).Text = FileName
                 CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(Owner), Button).PerformClick()
+            ElseIf F.Modal AndAlso F.Visible AndAlso OnDialog IsNot Nothing Then
+                OnDialog(F)
+                F.Close()
             End If
         Next
     End Sub
