@@ -41,9 +41,9 @@ Public Class ModuleServer
     '   0 datagrams received   1 bytes received   2 replies sent   3 bytes sent
     '   4 error replies sent   5 seconds since the stand-in started (filled in on read)
     Private ReadOnly _ctl(34) As UInteger
-    ' Status registers (0x62 b): register b*32+i+1 for b = 0..7 is the number of requests
-    ' received with CMD = b*32+i (all 256 command values); blocks 8..31 are 0.
-    Private ReadOnly _cmdCount(255) As UInteger
+    ' Status registers (0x62 b), 32 blocks of 32: register b*32+i+1 for b = 0..7 is the number of
+    ' requests received with CMD = b*32+i (all 256 command values); blocks 8..31 stay 0.
+    Private ReadOnly _cmdCount(1023) As UInteger
     ' 0x60 zeroes _ctl and _cmdCount; blocks, logs and the clock are kept.
 
     ' Logs: per task a list of 6-byte records status(2) event(2) time(2):
@@ -218,11 +218,11 @@ Public Class ModuleServer
         If log.Count > LOG_CAP Then log.RemoveAt(0)
     End Sub
 
-    ' count registers from index first as big-endian 32-bit values; those past regs are 0.
+    ' count registers from index first as big-endian 32-bit values.
     Private Shared Function Registers(ByVal regs As UInteger(), ByVal first As Integer, ByVal count As Integer) As Byte()
         Dim data(count * 4 - 1) As Byte
         For i As Integer = 0 To count - 1
-            Dim v As UInteger = If(first + i < regs.Length, regs(first + i), 0UI)
+            Dim v As UInteger = regs(first + i)
             data(i * 4) = CByte(v >> 24)
             data(i * 4 + 1) = CByte((v >> 16) And &HFFUI)
             data(i * 4 + 2) = CByte((v >> 8) And &HFFUI)
