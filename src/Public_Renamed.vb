@@ -3848,7 +3848,7 @@ Setting_F_Read_Error:
                 Else
                     IO_ChkData = TmpData1
                     'TmpData Rightから2ケタ
-                    If Numeric_Check_Sub(Right(IO_ChkData, 2), True, 0, 95) = 0 Then
+                    If Numeric_Check_Sub(Right(IO_ChkData, 2), False, 0, 95) = 0 Then
                         IO_ChkData = Left(IO_ChkData, IO_ChkData.Length - 2)
                         If Numeric_Check_Sub(Mid(IO_ChkData, IO_ChkData.Length, 1), False, 0, IO_WR) = 0 Then
                             If Numeric_Check_Sub(Mid(IO_ChkData, IO_ChkData.Length - 1, 1), False, 0, &H4) = 0 Then

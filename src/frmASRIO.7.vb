@@ -286,13 +286,13 @@ Partial Public Class frmASRIO
 		
 		
 		For i = 0 To 9
-			' A send entry with no type gets empty IO_No and IO_Size. Its IO_Type is not written
-			' here and keeps its previous value.
+			' A send entry with no type gets an empty IO_Type, IO_No and IO_Size, the unused row.
 			If SendIO_1(i).Text <> "" Then
 				OfflineFile.IO_Send(0).IO_Type(i) = SendIO_1(i).Text
 				OfflineFile.IO_Send(0).IO_No(i) = ASR_IOSet_Sub(SendIO_1(i).Text, SendTop_1(i).Text)
 				OfflineFile.IO_Send(0).IO_Size(i) = "H" & VB.Right("000" & Hex(Val(SendSize_1(i).Text)), 4)
 			Else
+				OfflineFile.IO_Send(0).IO_Type(i) = ""
 				OfflineFile.IO_Send(0).IO_No(i) = ""
 				OfflineFile.IO_Send(0).IO_Size(i) = ""
 			End If
@@ -302,6 +302,7 @@ Partial Public Class frmASRIO
 				OfflineFile.IO_Send(1).IO_No(i) = ASR_IOSet_Sub(SendIO_2(i).Text, SendTop_2(i).Text)
 				OfflineFile.IO_Send(1).IO_Size(i) = "H" & VB.Right("000" & Hex(Val(SendSize_2(i).Text)), 4)
 			Else
+				OfflineFile.IO_Send(1).IO_Type(i) = ""
 				OfflineFile.IO_Send(1).IO_No(i) = ""
 				OfflineFile.IO_Send(1).IO_Size(i) = ""
 			End If
@@ -311,6 +312,7 @@ Partial Public Class frmASRIO
 				OfflineFile.IO_Send(2).IO_No(i) = ASR_IOSet_Sub(SendIO_3(i).Text, SendTop_3(i).Text)
 				OfflineFile.IO_Send(2).IO_Size(i) = "H" & VB.Right("000" & Hex(Val(SendSize_3(i).Text)), 4)
 			Else
+				OfflineFile.IO_Send(2).IO_Type(i) = ""
 				OfflineFile.IO_Send(2).IO_No(i) = ""
 				OfflineFile.IO_Send(2).IO_Size(i) = ""
 			End If
@@ -320,6 +322,7 @@ Partial Public Class frmASRIO
 				OfflineFile.IO_Send(3).IO_No(i) = ASR_IOSet_Sub(SendIO_4(i).Text, SendTop_4(i).Text)
 				OfflineFile.IO_Send(3).IO_Size(i) = "H" & VB.Right("000" & Hex(Val(SendSize_4(i).Text)), 4)
 			Else
+				OfflineFile.IO_Send(3).IO_Type(i) = ""
 				OfflineFile.IO_Send(3).IO_No(i) = ""
 				OfflineFile.IO_Send(3).IO_Size(i) = ""
 			End If
@@ -329,6 +332,7 @@ Partial Public Class frmASRIO
 				OfflineFile.IO_Send(4).IO_No(i) = ASR_IOSet_Sub(SendIO_5(i).Text, SendTop_5(i).Text)
 				OfflineFile.IO_Send(4).IO_Size(i) = "H" & VB.Right("000" & Hex(Val(SendSize_5(i).Text)), 4)
 			Else
+				OfflineFile.IO_Send(4).IO_Type(i) = ""
 				OfflineFile.IO_Send(4).IO_No(i) = ""
 				OfflineFile.IO_Send(4).IO_Size(i) = ""
 			End If
@@ -339,6 +343,7 @@ Partial Public Class frmASRIO
 				OfflineFile.IO_Send(5).IO_No(i) = ASR_IOSet_Sub(SendIO_6(i).Text, SendTop_6(i).Text)
 				OfflineFile.IO_Send(5).IO_Size(i) = "H" & VB.Right("000" & Hex(Val(SendSize_6(i).Text)), 4)
 			Else
+				OfflineFile.IO_Send(5).IO_Type(i) = ""
 				OfflineFile.IO_Send(5).IO_No(i) = ""
 				OfflineFile.IO_Send(5).IO_Size(i) = ""
 			End If

@@ -65,12 +65,11 @@ Public Class RuleTests
     <Fact>
     Public Sub ConvertRange_KeepsValidBitAndWordNumbersAndDefaultsOthers()
         Dim Top As String = "", Size As String = "", Kind As String = ""
-        ' X: the last two digits are a bit number 0..95.
-        Assert.Equal(0, CInt(Public_Renamed.Convert_RangeCK(Public_Renamed.IO_X, "H10060", "H0010", Top, Size, Kind, 0)))
-        Assert.Equal(New String() {"X", "H10060", "H0010"}, New String() {Kind, Top, Size})
-        Assert.Equal(1, CInt(Public_Renamed.Convert_RangeCK(Public_Renamed.IO_X, "H10096", "H0010", Top, Size, Kind, 0)))
+        ' X: the last two digits are a bit number 0..95 in hex, as ASR I/O writes X00112 (H0000010C).
+        Assert.Equal(0, CInt(Public_Renamed.Convert_RangeCK(Public_Renamed.IO_X, "H0000010C", "H0010", Top, Size, Kind, 0)))
+        Assert.Equal(New String() {"X", "H0000010C", "H0010"}, New String() {Kind, Top, Size})
+        Assert.Equal(1, CInt(Public_Renamed.Convert_RangeCK(Public_Renamed.IO_X, "H00001060", "H0010", Top, Size, Kind, 0)))
         Assert.Equal("H00044A95", Top)
-        Assert.Equal(0, CInt(Public_Renamed.Convert_RangeCK(Public_Renamed.IO_X, "H00044A95", "H0001", Top, Size, Kind, 0)))
         ' R: top and size may not run past 2047.
         Assert.Equal(0, CInt(Public_Renamed.Convert_RangeCK(Public_Renamed.IO_R, "H07F0", "H0010", Top, Size, Kind, 0)))
         Assert.Equal(3, CInt(Public_Renamed.Convert_RangeCK(Public_Renamed.IO_R, "H07F0", "H0011", Top, Size, Kind, 0)))

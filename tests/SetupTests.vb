@@ -40,6 +40,7 @@ Public Class SetupTests
         Ui.Run(Sub()
                    Dim F = Ui.Open(MyProject.Forms.frmSetup)
                    F.Open_Text.Text = DownloadAndEdit(F, Path.Combine(Folder, "open.et2"))
+                   File.WriteAllText(F.Open_Text.Text, File.ReadAllText(F.Open_Text.Text).Replace("1, Send information]" & vbCrLf & "1,,,", "1, Send information]" & vbCrLf & "1,X,H0000010C,H0001"))
                    F.FileOpen_Command.PerformClick()
                    ' Not connected, each screen shows the opened file; its entries go back on close.
                    Dim E = Ui.Open(MyProject.Forms.frmETHSetting)
@@ -48,13 +49,23 @@ Public Class SetupTests
                    E.Close()
                    Dim OwnPort2 As String = ""
                    Ui.OnDialog = Sub(D) OwnPort2 = CType(D, frmASRConnect).OwnPortNo_2.Text
-                   Ui.Open(MyProject.Forms.frmASR).ASR_CON_Command.PerformClick()
+                   Dim A = Ui.Open(MyProject.Forms.frmASR)
+                   A.ASR_CON_Command.PerformClick()
                    Assert.Equal("2000", OwnPort2)
+                   ' Send row 1 of connection 1 is cleared on the ASR I/O screen.
+                   Dim Row1 As String = ""
+                   Ui.OnDialog = Sub(D)
+                                     Row1 = D.Controls.Find("SendIO_10", True)(0).Text
+                                     D.Controls.Find("SendIO_10", True)(0).Text = ""
+                                 End Sub
+                   A.ASR_IO_Command.PerformClick()
+                   Assert.Equal("X", Row1)
                    Ui.FileName = Saved
                    F.FileSave_Command.PerformClick()
                    Assert.Equal(New String() {"Download complete !!", "File Open complete !!", "File Save complete !!"}, Ui.Shown.ToArray())
                End Sub)
         Assert.Contains("[User IP address]" & vbCrLf & "HC0A8000A", File.ReadAllText(Saved))
+        Assert.Contains("1, Send information]" & vbCrLf & "1,,," & vbCrLf, File.ReadAllText(Saved))
     End Sub
 
     <Fact>
@@ -63,8 +74,8 @@ Public Class SetupTests
         Dim Source As Public_Renamed.SETUP_DATA = Nothing
         Source.Initialize()
         Source.CPU_Type = "0"
-        Source.IO_Send(0).IO_Type(0) = "X" : Source.IO_Send(0).IO_No(0) = "H10060" : Source.IO_Send(0).IO_Size(0) = "H0010"
-        Source.IO_Send(0).IO_Type(1) = "X" : Source.IO_Send(0).IO_No(1) = "H10096" : Source.IO_Send(0).IO_Size(1) = "H0010"
+        Source.IO_Send(0).IO_Type(0) = "X" : Source.IO_Send(0).IO_No(0) = "H0000010C" : Source.IO_Send(0).IO_Size(0) = "H0010"
+        Source.IO_Send(0).IO_Type(1) = "X" : Source.IO_Send(0).IO_No(1) = "H00001060" : Source.IO_Send(0).IO_Size(1) = "H0010"
         Assert.True(Public_Renamed.SetupFile_WRSub(Name, Source, False))
         Ui.Run(Sub()
                    Dim F = Ui.Open(MyProject.Forms.frmSetup)
@@ -74,6 +85,6 @@ Public Class SetupTests
                    Assert.Equal(New String() {"I/ONo is included beyond the limits of ETH. Do you convert it?", "Conversion complete !!"}, Ui.Shown.ToArray())
                End Sub, WithModule:=False)
         Dim Text As String = File.ReadAllText(Path.ChangeExtension(Name, "dat"))
-        Assert.Contains("1,X,H10060,H0010" & vbCrLf & "2,X,H00044A95,H0001", Text)
+        Assert.Contains("1,X,H0000010C,H0010" & vbCrLf & "2,X,H00044A95,H0001", Text)
     End Sub
 End Class
