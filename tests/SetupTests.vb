@@ -55,8 +55,9 @@ Public Class SetupTests
                    ' Send row 1 of connection 1 is cleared on the ASR I/O screen.
                    Dim Row1 As String = ""
                    Ui.OnDialog = Sub(D)
-                                     Row1 = D.Controls.Find("SendIO_10", True)(0).Text
-                                     D.Controls.Find("SendIO_10", True)(0).Text = ""
+                                     Dim Row As Control = D.Controls.Find("SendIO_10", True)(0)
+                                     Row1 = Row.Text
+                                     Row.Text = ""
                                  End Sub
                    A.ASR_IO_Command.PerformClick()
                    Assert.Equal("X", Row1)
@@ -64,8 +65,9 @@ Public Class SetupTests
                    F.FileSave_Command.PerformClick()
                    Assert.Equal(New String() {"Download complete !!", "File Open complete !!", "File Save complete !!"}, Ui.Shown.ToArray())
                End Sub)
-        Assert.Contains("[User IP address]" & vbCrLf & "HC0A8000A", File.ReadAllText(Saved))
-        Assert.Contains("1, Send information]" & vbCrLf & "1,,," & vbCrLf, File.ReadAllText(Saved))
+        Dim Text As String = File.ReadAllText(Saved)
+        Assert.Contains("[User IP address]" & vbCrLf & "HC0A8000A", Text)
+        Assert.Contains("1, Send information]" & vbCrLf & "1,,," & vbCrLf, Text)
     End Sub
 
     <Fact>
