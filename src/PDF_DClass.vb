@@ -54,6 +54,8 @@ Public Class PDF_DClass
             MsgBox(e.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "EH-ETH2 Configurator")
         Catch ex As System.ComponentModel.Win32Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "EH-ETH2 Configurator")
+        Finally
+            objProcess.Dispose()
         End Try
     End Sub
 End Class
