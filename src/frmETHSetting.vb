@@ -49,12 +49,14 @@ Friend Class frmETHSetting
 
         'オフラインファイル読込になった場合の処理
         If SetupFileRead(0) = True Then
-            ' Errors while applying the offline file are caught and not shown. Fields filled
-            ' before the error keep their new values.
+            ' Errors while applying the offline file are caught and shown. The fields then go
+            ' back to the default values.
             Try
                 Call R_Disp_Sub_ETH()
             Catch ex As Exception
                 ErrMsg = ex
+                Call Key_Change(3)
+                MsgBox(ErrMsg.Message, MsgBoxStyle.Exclamation, "EH-ETH2 Configurator")
             End Try
             ' The flag is cleared so the offline values are applied only once.
             SetupFileRead(0) = False

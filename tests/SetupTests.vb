@@ -71,6 +71,24 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub Open_AValueAScreenCannotShowIsReportedAndTheScreenTakesItsDefaults()
+        Dim Name As String = Path.Combine(Folder, "badspeed.et2")
+        Dim Source As Public_Renamed.SETUP_DATA = Nothing
+        Source.Initialize()
+        Source.IPAddr = "HC0A80009"
+        Source.Tran_Type = "FFFF"
+        Assert.True(Public_Renamed.SetupFile_WRSub(Name, Source, False))
+        Ui.Run(Sub()
+                   Dim F = Ui.Open(MyProject.Forms.frmSetup)
+                   F.Open_Text.Text = Name
+                   F.FileOpen_Command.PerformClick()
+                   Dim E = Ui.Open(MyProject.Forms.frmETHSetting)
+                   Assert.Equal(2, Ui.Shown.Count)
+                   Assert.Equal("1", E.IPSet_Text(3).Text)
+               End Sub, WithModule:=False)
+    End Sub
+
+    <Fact>
     Public Sub Convert_KeepsNumbersInRangeAndDefaultsOthersAfterYes()
         Dim Name As String = Path.Combine(Folder, "convert.et2")
         Dim Source As Public_Renamed.SETUP_DATA = Nothing
