@@ -1108,11 +1108,13 @@ Partial Public Class frmASRIO
             ' Load that built the controls.
             If IsInitializing Then Key_Change(3)
             If SetupFileRead(3) Then
-                ' Any exception from showing the file values is swallowed, so the flag below is
-                ' still cleared and the load still finishes.
+                ' An exception from showing the file values is shown and the fields go back to
+                ' their defaults. The flag below is still cleared and the load still finishes.
                 Try
                     R_Disp_Sub_ASI()
                 Catch ex As Exception
+                    Key_Change(3)
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "EH-ETH2 Configurator")
                 End Try
                 SetupFileRead(3) = False
             End If

@@ -60,11 +60,12 @@ Partial Public Class frmASR
 
             'ファイル読み出し時の表示処理
             Try
-                ' An exception part way through leaves the fields set so far from the file and the
-                ' rest at their defaults.
+                ' An exception part way through is shown, and the fields go back to their
+                ' defaults.
                 R_Disp_Sub_ASR()
             Catch ex As Exception
-
+                Key_Change(3)
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "EH-ETH2 Configurator")
             End Try
             SetupFileRead(1) = False
 

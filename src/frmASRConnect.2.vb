@@ -140,10 +140,12 @@ Partial Public Class frmASRConnect
             '画面再表示処理（ASCコマンド)
             If SetupFileRead(Ini_Number.ASR_INI) Then
                 Try
-                    ' Any error while redisplaying is swallowed, and the flag below is still
-                    ' cleared, so the redisplay is not retried.
+                    ' An error while redisplaying is shown and the fields go back to their defaults.
+                    ' The flag below is still cleared, so the redisplay is not retried.
                     R_Disp_Sub_ASC()
                 Catch Ex As Exception
+                    Key_Change(3)
+                    MsgBox(Ex.Message, MsgBoxStyle.Exclamation, "EH-ETH2 Configurator")
                 End Try
                 SetupFileRead(Ini_Number.ASR_INI) = False
             End If
