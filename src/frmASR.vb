@@ -1275,9 +1275,6 @@ Check_End_Bak_Flg_True:
                 CPUType_Combo.Text = "EHV-CPU128"
         End Select
         CPU_Type = HexToLong(OfflineFile.CPU_Type, OfflineFile.CPU_Type.Length)
-        ' Records the CPU type the offline data came with. ASR_IO_Command_Click disposes frmASRIO
-        ' when CPU_Type no longer matches it.
-        frmASRIO_CPU_Type = CPU_Type
 
     End Sub
     ''' <summary>

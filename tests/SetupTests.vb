@@ -89,6 +89,30 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub Open_AsrIOShowsTheListsOfTheFilesCpuType()
+        Dim Name As String = Path.Combine(Folder, "cpu0.et2")
+        Dim Source As Public_Renamed.SETUP_DATA = Nothing
+        Source.Initialize()
+        Source.CPU_Type = "0"
+        Source.IO_Send(0).IO_Type(0) = "WN" : Source.IO_Send(0).IO_No(0) = "H0010" : Source.IO_Send(0).IO_Size(0) = "H0001"
+        Assert.True(Public_Renamed.SetupFile_WRSub(Name, Source, False))
+        Ui.Run(Sub()
+                   Dim Row1 As String = ""
+                   Ui.OnDialog = Sub(D) Row1 = D.Controls.Find("SendIO_10", True)(0).Text
+                   ' ASR I/O is first built for EH-CPU316A, whose lists hold no WN.
+                   Dim A = Ui.Open(MyProject.Forms.frmASR)
+                   A.CPUType_Combo.Text = "EH-CPU316A"
+                   A.ASR_IO_Command.PerformClick()
+                   A.Close()
+                   Dim F = Ui.Open(MyProject.Forms.frmSetup)
+                   F.Open_Text.Text = Name
+                   F.FileOpen_Command.PerformClick()
+                   Ui.Open(MyProject.Forms.frmASR).ASR_IO_Command.PerformClick()
+                   Assert.Equal("WN", Row1)
+               End Sub, WithModule:=False)
+    End Sub
+
+    <Fact>
     Public Sub Convert_KeepsNumbersInRangeAndDefaultsOthersAfterYes()
         Dim Name As String = Path.Combine(Folder, "convert.et2")
         Dim Source As Public_Renamed.SETUP_DATA = Nothing
