@@ -71,28 +71,12 @@ Public Class SetupTests
     End Sub
 
     <Fact>
-    Public Sub Open_AValueAScreenCannotShowIsReportedAndTheScreenTakesItsDefaults()
-        Dim Name As String = Path.Combine(Folder, "badspeed.et2")
+    Public Sub Open_ScreensTakeTheFilesCpuTypeAndReportAValueTheyCannotShow()
+        Dim Name As String = Path.Combine(Folder, "cpu0.et2")
         Dim Source As Public_Renamed.SETUP_DATA = Nothing
         Source.Initialize()
         Source.IPAddr = "HC0A80009"
         Source.Tran_Type = "FFFF"
-        Assert.True(Public_Renamed.SetupFile_WRSub(Name, Source, False))
-        Ui.Run(Sub()
-                   Dim F = Ui.Open(MyProject.Forms.frmSetup)
-                   F.Open_Text.Text = Name
-                   F.FileOpen_Command.PerformClick()
-                   Dim E = Ui.Open(MyProject.Forms.frmETHSetting)
-                   Assert.Equal(2, Ui.Shown.Count)
-                   Assert.Equal("1", E.IPSet_Text(3).Text)
-               End Sub, WithModule:=False)
-    End Sub
-
-    <Fact>
-    Public Sub Open_AsrIOShowsTheListsOfTheFilesCpuType()
-        Dim Name As String = Path.Combine(Folder, "cpu0.et2")
-        Dim Source As Public_Renamed.SETUP_DATA = Nothing
-        Source.Initialize()
         Source.CPU_Type = "0"
         Source.IO_Send(0).IO_Type(0) = "WN" : Source.IO_Send(0).IO_No(0) = "H0010" : Source.IO_Send(0).IO_Size(0) = "H0001"
         Assert.True(Public_Renamed.SetupFile_WRSub(Name, Source, False))
@@ -109,6 +93,10 @@ Public Class SetupTests
                    F.FileOpen_Command.PerformClick()
                    Ui.Open(MyProject.Forms.frmASR).ASR_IO_Command.PerformClick()
                    Assert.Equal("WN", Row1)
+                   ' The link speed FFFF does not fit the Ethernet screen: it says so and shows its defaults.
+                   Dim E = Ui.Open(MyProject.Forms.frmETHSetting)
+                   Assert.Equal(2, Ui.Shown.Count)
+                   Assert.Equal("1", E.IPSet_Text(3).Text)
                End Sub, WithModule:=False)
     End Sub
 
